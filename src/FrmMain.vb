@@ -150,6 +150,25 @@ Public Class FrmMain
         CountNumber = 0
     End Sub
 
+    ''' <summary>
+    ''' Mono raises Load again each time ShowInTaskbar recreates the window, which would reset a
+    ''' running game on hide and show. It is passed on once, as on Windows.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        Static loaded As Boolean
+        If Not loaded Then
+            loaded = True
+            MyBase.OnLoad(e)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Mono's NotifyIcon does not join the components container that it is given, so the form's
+    ''' Dispose misses it and its finalizer fails at exit. It is disposed with the form here.
+    ''' </summary>
+    Private Sub FrmMain_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        NfyIcon.Dispose()
+    End Sub
 
     Private Sub BtnPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPause.Click
         ' The button text holds the pause state. The same literal strings are compared here and

@@ -17,8 +17,9 @@ Public Class FrmMain
                 Close()
             Case Else
                 ' BtnPause.Enabled is set on start and cleared on game over, so it serves as the
-                ' game-running flag. The timer restarts only when it is set.
-                If Me.BtnPause.Enabled = True Then
+                ' game-running flag; its text 暂停 means the game is not paused. The timer restarts
+                ' only when both hold.
+                If Me.BtnPause.Enabled = True And Me.BtnPause.Text = "暂停" Then
                     Tm1.Enabled = True
                 End If
         End Select
@@ -87,10 +88,11 @@ Public Class FrmMain
         LbScore.Text = "得分:" & Str(ScoreNumber)
         ' Imagestatus alternates between 0 and 1. On a tick where it was 0, the square just drawn
         ' stays up for one interval. On the next tick a new square is drawn and then cleared at
-        ' once with the rest, so the board is blank for one interval. RndNumber still changes on
-        ' that blank tick.
+        ' once with the rest, so the board is blank for one interval, and RndNumber is cleared so
+        ' that no square scores on it.
         If Imagestatus = 1 Then
             Imagestatus = 0
+            RndNumber = 0
             PicBox1.Image = My.Resources.BackgroundImg
             PicBox2.Image = My.Resources.BackgroundImg
             PicBox3.Image = My.Resources.BackgroundImg
@@ -123,9 +125,12 @@ Public Class FrmMain
             MsgBox("游戏结束,得分:" & ScoreNumber, MsgBoxStyle.OkOnly, "Game Over！")
             Me.BtnPause.Text = "暂停"
             Me.BtnPause.Enabled = False
-            ' StartNewG relies on this reset of the score and both bars when it starts a game with
-            ' the timer off. LifeNumber stays at 0 until the next start sets it to 3.
+            ' StartNewG relies on this reset of the score, both bars and the click credit when it
+            ' starts a game while none runs. LifeNumber stays at 0 until the next start sets it to 3.
             ScoreNumber = 0
+            RndNumber = 0
+            ClickNumber = 1
+            CheckClickNumber = 0
             Me.LbScore.Text = "得分:"
             PrgBar1.Value = 300
             PrgLifePlus.Value = 0
@@ -188,6 +193,7 @@ Public Class FrmMain
             Tm1.Enabled = False
         Else
             BtnPause.Text = "暂停"
+            RndNumber = 0
             PicBox1.Image = My.Resources.BackgroundImg
             PicBox2.Image = My.Resources.BackgroundImg
             PicBox3.Image = My.Resources.BackgroundImg
@@ -204,7 +210,7 @@ Public Class FrmMain
     Private Sub StartNewG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartNewG.Click
         ' This path does not reset the score or the bars itself. It relies on the game-over branch
         ' in Tm1_Tick having done so.
-        If Tm1.Enabled = False Then
+        If BtnPause.Enabled = False Then
             If RBtnEasy.Checked = True Then
                 Tm1.Interval = 750
                 CountNumber = 0
@@ -239,11 +245,15 @@ Public Class FrmMain
                 PicBox9.Image = My.Resources.BackgroundImg
             End If
         Else
-            ' The board is stopped while the confirm box is open. Cancel resumes the same game.
+            ' The board is stopped while the confirm box is open. Cancel resumes the same game, or
+            ' leaves it paused.
             Tm1.Enabled = False
             Select Case MsgBox("你想放弃当前进度开始新游戏吗？", MsgBoxStyle.OkCancel, "放弃进度")
                 Case MsgBoxResult.Ok
                     ScoreNumber = 0
+                    RndNumber = 0
+                    ClickNumber = 1
+                    CheckClickNumber = 0
                     PrgBar1.Value = 300
                     PrgLifePlus.Value = 0
                     LifePlusNumber = 0
@@ -281,7 +291,9 @@ Public Class FrmMain
                         PicBox9.Image = My.Resources.BackgroundImg
                     End If
                 Case Else
-                    Tm1.Enabled = True
+                    If BtnPause.Text = "暂停" Then
+                        Tm1.Enabled = True
+                    End If
             End Select
         End If
     End Sub
@@ -300,18 +312,19 @@ Public Class FrmMain
             BtnHide.Text = "隐藏到托盘区"
             Me.ShowInTaskbar = True
             Me.Visible = True
-            If Me.BtnPause.Enabled = True Then
+            If Me.BtnPause.Enabled = True And Me.BtnPause.Text = "暂停" Then
                 Tm1.Enabled = True
             End If
         End If
     End Sub
 
     Private Sub PicBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicBox1.Click
-        ' This is counted before the timer check, so clicks made while paused, hidden or between
-        ' games also add credit.
-        ClickNumber = ClickNumber + 1
+        ' Only clicks while the timer runs add credit, so clicks made while paused, hidden or
+        ' between games don't.
         If Tm1.Enabled = True Then
-            ' A hit is judged only by RndNumber, the square picked by the latest tick.
+            ClickNumber = ClickNumber + 1
+            ' A hit is judged only by RndNumber, the square picked by the latest tick. It is cleared
+            ' once that figure is hit or the board is blank.
             If RndNumber = 1 Then
                 ScoreNumber = ScoreNumber + 1
                 PlayBackgroundSoundFile1()
@@ -332,6 +345,7 @@ Public Class FrmMain
                     End If
                 End If
                 PicBox1.Image = My.Resources.KickedImg
+                RndNumber = 0
             Else
                 ' A wrong square costs a life at once, behind the same guard as a missed figure.
                 If PrgBar1.Value > 0 Then
@@ -343,8 +357,8 @@ Public Class FrmMain
     End Sub
 
     Private Sub PicBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicBox2.Click
-        ClickNumber = ClickNumber + 1
         If Tm1.Enabled = True Then
+            ClickNumber = ClickNumber + 1
             If RndNumber = 2 Then
                 ScoreNumber = ScoreNumber + 1
                 PlayBackgroundSoundFile1()
@@ -359,6 +373,7 @@ Public Class FrmMain
                     End If
                 End If
                 PicBox2.Image = My.Resources.KickedImg
+                RndNumber = 0
             Else
                 If PrgBar1.Value > 0 Then
                     PrgBar1.Value = PrgBar1.Value - 100
@@ -369,8 +384,8 @@ Public Class FrmMain
     End Sub
 
     Private Sub PicBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicBox3.Click
-        ClickNumber = ClickNumber + 1
         If Tm1.Enabled = True Then
+            ClickNumber = ClickNumber + 1
             If RndNumber = 3 Then
                 ScoreNumber = ScoreNumber + 1
                 PlayBackgroundSoundFile1()
@@ -385,6 +400,7 @@ Public Class FrmMain
                     End If
                 End If
                 PicBox3.Image = My.Resources.KickedImg
+                RndNumber = 0
             Else
                 If PrgBar1.Value > 0 Then
                     PrgBar1.Value = PrgBar1.Value - 100
@@ -395,8 +411,8 @@ Public Class FrmMain
     End Sub
 
     Private Sub PicBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicBox4.Click
-        ClickNumber = ClickNumber + 1
         If Tm1.Enabled = True Then
+            ClickNumber = ClickNumber + 1
             If RndNumber = 4 Then
                 ScoreNumber = ScoreNumber + 1
                 PlayBackgroundSoundFile1()
@@ -411,6 +427,7 @@ Public Class FrmMain
                     End If
                 End If
                 PicBox4.Image = My.Resources.KickedImg
+                RndNumber = 0
             Else
                 If PrgBar1.Value > 0 Then
                     PrgBar1.Value = PrgBar1.Value - 100
@@ -421,8 +438,8 @@ Public Class FrmMain
     End Sub
 
     Private Sub PicBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicBox5.Click
-        ClickNumber = ClickNumber + 1
         If Tm1.Enabled = True Then
+            ClickNumber = ClickNumber + 1
             If RndNumber = 5 Then
                 ScoreNumber = ScoreNumber + 1
                 PlayBackgroundSoundFile1()
@@ -437,6 +454,7 @@ Public Class FrmMain
                     End If
                 End If
                 PicBox5.Image = My.Resources.KickedImg
+                RndNumber = 0
             Else
                 If PrgBar1.Value > 0 Then
                     PrgBar1.Value = PrgBar1.Value - 100
@@ -447,8 +465,8 @@ Public Class FrmMain
     End Sub
 
     Private Sub PicBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicBox6.Click
-        ClickNumber = ClickNumber + 1
         If Tm1.Enabled = True Then
+            ClickNumber = ClickNumber + 1
             If RndNumber = 6 Then
                 ScoreNumber = ScoreNumber + 1
                 PlayBackgroundSoundFile1()
@@ -463,6 +481,7 @@ Public Class FrmMain
                     End If
                 End If
                 PicBox6.Image = My.Resources.KickedImg
+                RndNumber = 0
             Else
                 If PrgBar1.Value > 0 Then
                     PrgBar1.Value = PrgBar1.Value - 100
@@ -473,8 +492,8 @@ Public Class FrmMain
     End Sub
 
     Private Sub PicBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicBox7.Click
-        ClickNumber = ClickNumber + 1
         If Tm1.Enabled = True Then
+            ClickNumber = ClickNumber + 1
             If RndNumber = 7 Then
                 ScoreNumber = ScoreNumber + 1
                 PlayBackgroundSoundFile1()
@@ -489,6 +508,7 @@ Public Class FrmMain
                     End If
                 End If
                 PicBox7.Image = My.Resources.KickedImg
+                RndNumber = 0
             Else
                 If PrgBar1.Value > 0 Then
                     PrgBar1.Value = PrgBar1.Value - 100
@@ -499,8 +519,8 @@ Public Class FrmMain
     End Sub
 
     Private Sub PicBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicBox8.Click
-        ClickNumber = ClickNumber + 1
         If Tm1.Enabled = True Then
+            ClickNumber = ClickNumber + 1
             If RndNumber = 8 Then
                 ScoreNumber = ScoreNumber + 1
                 PlayBackgroundSoundFile1()
@@ -515,6 +535,7 @@ Public Class FrmMain
                     End If
                 End If
                 PicBox8.Image = My.Resources.KickedImg
+                RndNumber = 0
             Else
                 If PrgBar1.Value > 0 Then
                     PrgBar1.Value = PrgBar1.Value - 100
@@ -525,8 +546,8 @@ Public Class FrmMain
     End Sub
 
     Private Sub PicBox9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicBox9.Click
-        ClickNumber = ClickNumber + 1
         If Tm1.Enabled = True Then
+            ClickNumber = ClickNumber + 1
             If RndNumber = 9 Then
                 ScoreNumber = ScoreNumber + 1
                 PlayBackgroundSoundFile1()
@@ -541,6 +562,7 @@ Public Class FrmMain
                     End If
                 End If
                 PicBox9.Image = My.Resources.KickedImg
+                RndNumber = 0
             Else
                 If PrgBar1.Value > 0 Then
                     PrgBar1.Value = PrgBar1.Value - 100
@@ -571,7 +593,7 @@ Public Class FrmMain
             Case MsgBoxResult.Ok
                 Close()
             Case Else
-                If Me.BtnPause.Enabled = True Then
+                If Me.BtnPause.Enabled = True And Me.BtnPause.Text = "暂停" Then
                     Tm1.Enabled = True
                 End If
         End Select
@@ -676,14 +698,14 @@ Public Class FrmMain
 
     ''' <summary>
     ''' This mirrors the show branch of BtnHide_Click. The timer restarts only while a game is
-    ''' running.
+    ''' running and not paused.
     ''' </summary>
     Private Sub NfyIcon_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NfyIcon.MouseDoubleClick
         NfyIcon.Text = "WakeUp"
         BtnHide.Text = "隐藏到托盘区"
         Me.ShowInTaskbar = True
         Me.Visible = True
-        If Me.BtnPause.Enabled = True Then
+        If Me.BtnPause.Enabled = True And Me.BtnPause.Text = "暂停" Then
             Tm1.Enabled = True
         End If
     End Sub

@@ -49,12 +49,21 @@ Public Class FrmMainTests
             f.StartNewG.PerformClick()
             Play.Hit(f)
             Play.Miss(f)
+            Dim figure = Array.Find(Squares(f), Function(p) Shows(p.Image, "SleepyImg"))
             Dim boxes = Answer(f, "Cancel")
             f.StartNewG.PerformClick()
             Assert.Equal(("放弃进度", "你想放弃当前进度开始新游戏吗？", False), Assert.Single(boxes))
             Assert.True(f.Tm1.Enabled)
             Assert.Equal(200, f.PrgBar1.Value)
             Assert.Equal(1, f.PrgLifePlus.Value)
+
+            ' While paused the box is asked too, and Cancel leaves the game paused.
+            f.BtnPause.PerformClick()
+            boxes = Answer(f, "Cancel")
+            f.StartNewG.PerformClick()
+            Assert.Equal("放弃进度", Assert.Single(boxes).Title)
+            Assert.False(f.Tm1.Enabled)
+            Assert.Equal("继续", f.BtnPause.Text)
 
             f.RBtnHard.Checked = True
             boxes = Answer(f, "OK")
@@ -64,8 +73,14 @@ Public Class FrmMainTests
             Assert.Equal(500, f.Tm1.Interval)
             Assert.Equal(300, f.PrgBar1.Value)
             Assert.Equal(0, f.PrgLifePlus.Value)
-            Tick(f)
+            ' The old game's figure and click credit are gone: its square is a miss, and the
+            ' next life is lost on the fifth tick.
+            Raise(figure, "OnClick")
+            For i = 1 To 5
+                Tick(f)
+            Next
             Assert.Equal("得分: 0", f.LbScore.Text)
+            Assert.Equal(100, f.PrgBar1.Value)
         End Using
     End Sub
 
@@ -100,8 +115,12 @@ Public Class FrmMainTests
             Assert.True(Shows(square.Image, "KickedImg"))
             Assert.Equal(1, f.PrgLifePlus.Value)
             Assert.Equal(300, f.PrgBar1.Value)
+            Raise(square, "OnClick")
+            Assert.Equal(1, f.PrgLifePlus.Value)
             Tick(f)
             Assert.Equal("得分: 1", f.LbScore.Text)
+            Array.ForEach(Squares(f), Sub(p) Raise(p, "OnClick"))
+            Assert.Equal(1, f.PrgLifePlus.Value)
         End Using
     End Sub
 
@@ -127,6 +146,7 @@ Public Class FrmMainTests
             Assert.True(f.Tm1.Enabled)
             Dim boxes = Answer(f, "OK")
             Play.Miss(f)
+            Raise(Array.Find(Squares(f), Function(p) Not Shows(p.Image, "SleepyImg")), "OnClick")
             Tick(f)
             Assert.Equal(("Game Over！", "游戏结束,得分:1", False), Assert.Single(boxes))
             Assert.All(Squares(f), Sub(p) Assert.True(Shows(p.Image, "SleepyImg")))
@@ -138,6 +158,9 @@ Public Class FrmMainTests
             f.StartNewG.PerformClick()
             Tick(f)
             Assert.Equal("得分: 0", f.LbScore.Text)
+            Tick(f)
+            Tick(f)
+            Assert.Equal(200, f.PrgBar1.Value)
         End Using
     End Sub
 
@@ -154,6 +177,8 @@ Public Class FrmMainTests
             Assert.Equal("暂停", f.BtnPause.Text)
             Assert.True(f.Tm1.Enabled)
             Assert.All(Squares(f), Sub(p) Assert.True(Shows(p.Image, "BackgroundImg")))
+            Array.ForEach(Squares(f), Sub(p) Raise(p, "OnClick"))
+            Assert.Equal(0, f.PrgLifePlus.Value)
         End Using
     End Sub
 
@@ -163,7 +188,7 @@ Public Class FrmMainTests
         Assert.Equal(If(shown, "隐藏到托盘区", "显示主界面"), f.BtnHide.Text)
     End Sub
 
-    ''' <summary>The game goes on after hiding and showing; the timer starts only while a game runs.</summary>
+    ''' <summary>The game goes on after hiding and showing; the timer starts only while a game runs unpaused.</summary>
     <Fact>
     Public Sub HideToTrayAndShowAgain()
         Dim doubleClick As New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)
@@ -186,6 +211,14 @@ Public Class FrmMainTests
             Tick(f)
             Assert.Empty(over)
             Assert.Equal("得分: 1", f.LbScore.Text)
+            ' A paused game stays paused.
+            f.BtnPause.PerformClick()
+            f.BtnHideBar.PerformClick()
+            Raise(f.NfyIcon, "OnMouseDoubleClick", doubleClick)
+            Assert.False(f.Tm1.Enabled)
+            f.BtnHide.PerformClick()
+            f.BtnHide.PerformClick()
+            Assert.False(f.Tm1.Enabled)
         End Using
         Using f = Open()
             f.BtnHide.PerformClick()
@@ -219,7 +252,7 @@ Public Class FrmMainTests
         End Using
     End Sub
 
-    ''' <summary>Cancel starts the timer again only while a game runs; OK closes the window.</summary>
+    ''' <summary>Cancel starts the timer again only while a game runs unpaused; OK closes the window.</summary>
     <Fact>
     Public Sub Quit()
         Using f = Open()
@@ -228,6 +261,14 @@ Public Class FrmMainTests
             f.BtnClose.PerformClick()
             Assert.Equal(("退出", "确定退出游戏吗？", False), Assert.Single(boxes))
             Assert.True(f.Tm1.Enabled)
+            ' A paused game stays paused.
+            f.BtnPause.PerformClick()
+            Answer(f, "Cancel")
+            f.BtnClose.PerformClick()
+            Assert.False(f.Tm1.Enabled)
+            Answer(f, "Cancel")
+            f.BtnQuit.PerformClick()
+            Assert.False(f.Tm1.Enabled)
             Answer(f, "OK")
             f.BtnQuit.PerformClick()
             Assert.True(f.IsDisposed)
@@ -304,7 +345,7 @@ Public Class FrmMainTests
         End Using
     End Sub
 
-    ''' <summary>Clicks between games, while paused and while hidden neither score nor cost a life.</summary>
+    ''' <summary>Clicks between games, while paused and while hidden neither score, cost a life nor add click credit.</summary>
     <Fact>
     Public Sub ClicksOutsideAGameCountForNothing()
         Using f = Open()
@@ -320,6 +361,9 @@ Public Class FrmMainTests
             Assert.Equal(0, f.PrgLifePlus.Value)
             Tick(f)
             Assert.Equal("得分: 0", f.LbScore.Text)
+            ' The figure left unclicked costs a life on the third tick.
+            Tick(f)
+            Assert.Equal(200, f.PrgBar1.Value)
         End Using
     End Sub
 End Class
